@@ -1,0 +1,6 @@
+Namespace Ready
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace
