@@ -91,7 +91,7 @@ namespace Ready.Views
 						if (model != null)
 						{
 							// Get Wave Power(Amount)
-							_ = BassManager.GetWavePower(model);
+							BassManager.GetWavePower(model);
 
 							models.Add(model);
 							// The HashSet records each folder once, however many sound files it
