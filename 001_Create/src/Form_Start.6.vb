@@ -69,7 +69,7 @@ Partial Public Class Form_Start
         If ModelNameSlct = "(none)" Then
             RichTextBox2.Text = ""
         Else
-            Dim FN As String = CurDirCr_Ready & "\" & ModelNameSlct & "\fcn.mpl"
+            Dim FN As String = CurDirCr_Ready & "\" & ModelNameSlct & "\Fcn.mpl"
             If Not File.Exists(FN) Then
                 MsgBox("File  '" & FN & "'  is not exist")
                 RichTextBox2.Text = ""

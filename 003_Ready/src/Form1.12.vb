@@ -43,14 +43,6 @@ Partial Public Class Form1
     '                             вычерчивания координатных осей
     'директория библиотечных режимов
 
-    ''' <summary>
-    ''' Each array is passed by its first element ByRef, so the native routine gets the address of
-    ''' contiguous storage and may read or write past that element. Every array must already be
-    ''' dimensioned to whatever Solve touches.
-    ''' </summary>
-    Public Declare Sub Solve Lib "Solve.DLL" (ByRef F_Y As Double, _
-                            ByRef F_Param As Double, ByRef I_Param As Integer, _
-                            ByRef I_Y As Integer, ByRef p As Double)
 
 
     'Объявление графических переменных

@@ -8,13 +8,6 @@ Partial Public Class Form_Koshi
 
 #Region " Windows Form Designer generated code "
 
-    ''' <summary>
-    ''' Each array is passed by its first element, so the native code gets the start of the array.
-    ''' F_Y must hold t, NComp components and one more slot. p is passed from index 1.
-    ''' </summary>
-    Declare Sub Solve Lib "Solve.DLL" Alias "Solve" (ByRef F_Y As Double, _
-    ByRef F_Param As Double, ByRef I_Param As Integer, _
-    ByRef I_Y As Integer, ByRef p As Double)
 
 #End Region
 
