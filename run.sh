@@ -4,8 +4,15 @@
 set -e
 cd "$(dirname "$0")"
 TOP=$PWD
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || [ ! -e /usr/lib/libgdiplus.so ]; then
-  apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb libgdiplus xauth >/dev/null
+# Lays out a run folder: the files Create and Ready read and the stand-ins of stubs/.
+layout() {
+  mkdir -p "$1/Taldavel/INPUT" "$1/Taldavel/Output" "$1/Taldavel/OUTPUT"
+  cp -n 001_Create/data/* "$1/"
+  cp -r stubs/View_HTML.bat stubs/PS_Pad stubs/chm_viewer stubs/native/. "$1/"
+}
+[ "$1" = layout ] && { layout "$2"; exit; }
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || [ ! -e /usr/lib/libgdiplus.so ] || ! command -v xmessage >/dev/null; then
+  apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb libgdiplus xauth x11-utils >/dev/null
 fi
 export MONO_IOMAP=all
 build() { dotnet build -nologo -v q -c Release "$1" >/tmp/build.log || { cat /tmp/build.log; exit 1; }; }
@@ -14,9 +21,9 @@ build 003_Ready/src/App.vbproj
 build 002_VBCallsFortran/src/VBCallsFortran.vbproj
 # The run folder: Create and Ready share one folder with the files both read and the stand-ins of stubs/.
 R=$TOP/run
-mkdir -p "$R/Taldavel/INPUT" "$R/Taldavel/Output" "$R/Taldavel/OUTPUT"
+layout "$R"
 cp 001_Create/src/bin/Release/net48/Create.exe* 003_Ready/src/bin/Release/net48/Ready.exe* "$R/"
-cp -n 001_Create/data/* "$R/"
+export MONO_HELP_VIEWER=$R/chm_viewer
 [ -e "$R/SlctModel.txt" ] || echo "(none)" > "$R/SlctModel.txt"
 display() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a "$@"; fi; }
 case "$1" in

@@ -20,12 +20,7 @@ Module Helpers
     ''' </summary>
     Function NewRunFolder(ParamArray Models() As String) As String
         Dim D As String = Path.Combine(Path.GetTempPath(), "runtest-" & Guid.NewGuid().ToString("N"))
-        For Each S In {"Taldavel/INPUT", "Taldavel/Output", "Taldavel/OUTPUT"}
-            Directory.CreateDirectory(Path.Combine(D, S))
-        Next
-        For Each F In Directory.GetFiles(Path.Combine(Repo, "001_Create/data"))
-            File.Copy(F, Path.Combine(D, Path.GetFileName(F)))
-        Next
+        Diagnostics.Process.Start("bash", Repo & "/run.sh layout " & D).WaitForExit()
         For Each M In Models
             Directory.CreateDirectory(Path.Combine(D, M))
             For Each F In Directory.GetFiles(Path.Combine(Repo, "tests/data", M))
@@ -78,5 +73,60 @@ Module Helpers
             If Fi.FieldType Is GetType(String) Then S &= " " & CStr(Fi.GetValue(F))
         Next
         Return S
+    End Function
+
+    ''' <summary>
+    ''' Raises a toolbar button's click as a user's click does.
+    ''' </summary>
+    Sub Press(Button As ToolBarButton)
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Button.Parent, {New ToolBarButtonClickEventArgs(Button)})
+    End Sub
+
+    Sub PressEnter(F As Form, Handler As String, Box As TextBox, Text As String)
+        Box.Text = Text
+        CallPrivate(F, Handler, Box, New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>
+    ''' Create's steps for a model: name, counts, equations saved; returns the open window.
+    ''' </summary>
+    Function CreateModel(Name As String, NComp As Integer, NParm As Integer, Equations As String) As Create.Form_Start
+        Dim F As New Create.Form_Start()
+        F.Show()
+        PressEnter(F, "txb_NewModNam_KeyDown", F.txb_NewModNam, Name)
+        PressEnter(F, "txb_NComp_KeyDown", F.txb_NComp, CStr(NComp))
+        PressEnter(F, "txt_NParm_KeyDown", F.txb_NParm, CStr(NParm))
+        F.rtb_Equa.Text = Equations
+        Press(F.tbb_MC_Equa_Save)
+        Return F
+    End Function
+
+    ''' <summary>
+    ''' Model2's Solve.dll and RiSolve.dll, built once through Create. Mono binds a Declare to the
+    ''' first library it loads for the whole process, so every Ready test uses this one model.
+    ''' </summary>
+    Private ReadOnly Libraries As New Lazy(Of String)(
+        Function()
+            Dim D = NewRunFolder("Model2")
+            Using F = CreateModel("Model2", 2, 2, File.ReadAllText(Path.Combine(D, "Model2/Fcn.mpl")))
+                F.mi_Solve.PerformClick()
+                F.mi_RiSolve.PerformClick()
+            End Using
+            Return Path.Combine(D, "Model2")
+        End Function)
+
+    ''' <summary>
+    ''' A run folder with Model2 and its libraries, selected, and Ready opened on it.
+    ''' </summary>
+    Function ReadyOnModel2() As Ready.Form_Koshi
+        Dim Libs = Libraries.Value
+        Dim D = NewRunFolder("Model2")
+        For Each N In {"Solve.dll", "RiSolve.dll"}
+            File.Copy(Path.Combine(Libs, N), Path.Combine(D, "Model2", N))
+        Next
+        File.WriteAllText(Path.Combine(D, "SlctModel.txt"), "Model2" & vbLf)
+        Dim F As New Ready.Form_Koshi()
+        F.Show()
+        Return F
     End Function
 End Module

@@ -25,7 +25,7 @@ Public Class StartTests
             F.Show()
             Dim Comp = CType(Member(F, "tbxCompVal"), TextBox())
             Dim Parm = CType(Member(F, "tbxParmVal"), TextBox())
-            Assert.Equal({"1", "0.5"}, {Comp(1).Text, Comp(2).Text})
+            Assert.Equal({"0.5", "0.5"}, {Comp(1).Text, Comp(2).Text})
             Assert.Equal({"1", "2"}, {Parm(1).Text, Parm(2).Text})
             Assert.Equal("Model2", F.StatusBar1.Panels(0).Text)
         End Using

@@ -1,7 +1,14 @@
 Namespace Create
 Public Class Find_Repl
     Inherits System.Windows.Forms.Form
-    Private TxtBox As RichTextBox
+    ''' <summary>
+    ''' The box of the tab the window was last opened from (Form_Start.rtxBox).
+    ''' </summary>
+    Private ReadOnly Property TxtBox As RichTextBox
+        Get
+            Return Form_Start.rtxBox
+        End Get
+    End Property
 
     Public Sub New()
         MyBase.New()
@@ -12,7 +19,6 @@ Public Class Find_Repl
 
     Private Sub frm_Find_Repl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        TxtBox = Form_Start.rtxBox
         tbb_Replace.Enabled = False
     End Sub
     Private Sub tb_Find_Repl1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tb_Find_Repl1.ButtonClick
@@ -24,6 +30,10 @@ Public Class Find_Repl
         ' the current match is skipped: index 4 searches from position 6.
         If e.Button Is tbb_Find_Next Then FindNorm(TxtBox.SelectionStart + 2)
         If e.Button Is tbb_Exit Then Me.Hide()
+    End Sub
+    Private Sub Find_Repl_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' The window X hides the form as Exit does, so the next Find can show it again.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True : Me.Hide()
     End Sub
     Private Sub mi_Replace_All_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mi_Replace_All.Click
         Replace_All()

@@ -434,7 +434,7 @@ Partial Public Class Form_Start
     Private Sub txb_NComp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txb_NComp.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' This limit of 3 is checked before the shared count routine and does not set CNCL.
-            If CInt(txb_NComp.Text) > 3 Then
+            If txb_NComp.Text <> "" AndAlso CInt(txb_NComp.Text) > 3 Then
                 MsgBox("In demo-versions of the package is allowed dimensionality of the system <= 3")
                 Exit Sub
             End If

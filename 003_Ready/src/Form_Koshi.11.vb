@@ -563,12 +563,10 @@ Partial Public Class Form_Koshi
         Else
             'N
             Xom = CDbl(Format((XmaXmi3(0)), "0.00E+0"))
-            tbxPuan_N(Ig).Text = CStr(1)
-            tbxPuan_N(Jg).Text = CStr(1)
-            tbxPuan_N(Kg).Text = CStr(1)
-            tbxPuan_Xo(Ig).Text = CStr(Xom)
-            tbxPuan_Xo(Jg).Text = CStr(Xom)
-            tbxPuan_Xo(Kg).Text = CStr(Xom)
+            For Each K In {Ig, Jg, Kg}
+                ' A model with fewer than 3 drawn components has 0 for the axes it lacks.
+                If K > 0 Then tbxPuan_N(K).Text = CStr(1) : tbxPuan_Xo(K).Text = CStr(Xom)
+            Next
 
         End If
         N_Xo_Yes = True

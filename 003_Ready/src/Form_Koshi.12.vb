@@ -282,6 +282,9 @@ Partial Public Class Form_Koshi
         ' rows that Massiv_I reads.
         ORV(0, F_Y)       ' Запомнили начальные зн-я  из F_Y
 
+        ' Schyot's Solve.DLL is looked up in the folder that is current when Schyot is first
+        ' compiled, so the model folder is made current before the call.
+        Environment.CurrentDirectory = WorkDirRe
         Schyot()         ' Цикл LTmax  вычислений
 
         ' This closes SW1, so it must run after NazPotTab_MM has opened the file and written the

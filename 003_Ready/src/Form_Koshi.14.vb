@@ -142,6 +142,8 @@ Partial Public Class Form_Koshi
             DataRInput()
             Grid_SSS(PictureBox_Graph_S, objGraph_S, "SSol")
             INQ_Delay = TrackBar1.Value()
+            ' As for Schyot: RiSolve.DLL is looked up in the folder current at this call.
+            Environment.CurrentDirectory = WorkDirRe
             Run_RiSolve()
             ' Enabled after every run. Switching tabs disables it again when F_Risolv(10) is 0.
             tbb_SS_Stab_Draw.Enabled = True
