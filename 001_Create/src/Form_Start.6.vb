@@ -36,6 +36,22 @@ Partial Public Class Form_Start
         rtxBoxC = rtb_Comp1
         rtxBoxP = rtb_Parm1
         StatusBar1.Panels(4).Text = DateTime.Today
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then HideSeparators(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Mono lays a separator of these vertical toolbars out as tall as a button, which pushes the
+    ''' last buttons under the group boxes below them; there the separators are hidden.
+    ''' </summary>
+    Private Sub HideSeparators(ByVal Parent As Control)
+        For Each C As Control In Parent.Controls
+            If TypeOf C Is ToolBar Then
+                For Each B As ToolBarButton In CType(C, ToolBar).Buttons
+                    If B.Style = ToolBarButtonStyle.Separator Then B.Visible = False
+                Next
+            End If
+            HideSeparators(C)
+        Next
     End Sub
 
     Private Sub TabControl_Create_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl_Create.SelectedIndexChanged
@@ -89,9 +105,10 @@ Partial Public Class Form_Start
     Private Sub tb_PS_ReMo_ButtonClick_1(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tb_PS_ReMo.ButtonClick
         If e.Button Is tbb_PS_ReMo_Work Then
             ' The program started below inherits this working directory. Wait is False, so control
-            ' returns at once.
+            ' returns at once. Path.Combine gives the path in the system's own form, so that on
+            ' Mono the runtime also finds Ready.exe.config beside it.
             Environment.CurrentDirectory = CurDirCr_Create
-            Shell(CurDirCr_Ready & "\Ready.exe", AppWinStyle.NormalFocus, False, -1)
+            Shell(Path.Combine(CurDirCr_Ready, "Ready.exe"), AppWinStyle.NormalFocus, False, -1)
         End If
         If e.Button Is tbb_PS_ReMo_Dele Then
             Delete_()

@@ -134,6 +134,22 @@ Partial Public Class Form_Koshi
             N_Xo_Yes = False
             .StatusBar1.Panels(7).Text = Today
         End With
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then HideSeparators(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Mono lays a separator of these vertical toolbars out as tall as a button, which pushes the
+    ''' last buttons under the group boxes below them; there the separators are hidden.
+    ''' </summary>
+    Private Sub HideSeparators(ByVal Parent As Control)
+        For Each C As Control In Parent.Controls
+            If TypeOf C Is ToolBar Then
+                For Each B As ToolBarButton In CType(C, ToolBar).Buttons
+                    If B.Style = ToolBarButtonStyle.Separator Then B.Visible = False
+                Next
+            End If
+            HideSeparators(C)
+        Next
     End Sub
 
     Private Sub Depend_NComp()
