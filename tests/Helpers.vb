@@ -64,7 +64,7 @@ Module Helpers
         Return Texts
     End Function
 
-    Private Function FormText(F As Form) As String
+    Function FormText(F As Form) As String
         Dim S As String = F.Text
         For Each C As Control In F.Controls
             S &= " " & C.Text
