@@ -5,7 +5,7 @@ cd "$(dirname "$0")" || exit 1
 { echo "<html><head><title>$(basename "$PWD") - HTMLresults</title></head><body><pre>"
   sed -e 's/&/\&amp;/g' -e 's/</\&lt;/g' -e 's/>/\&gt;/g' HTMLresults.dat
   echo "</pre></body></html>"; } > HTMLresults.html
-for b in xdg-open chromium firefox; do
+for b in x-www-browser chromium firefox; do
   command -v $b >/dev/null && exec $b HTMLresults.html
 done
 exec xmessage -center -file HTMLresults.dat
