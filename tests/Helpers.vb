@@ -40,31 +40,35 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Runs Act while a timer closes every modal window that opens (message boxes, dialogs) and
-    ''' returns their texts, so that a test is never blocked by one.
+    ''' Starts a timer that closes every modal window that opens (message boxes, dialogs) and
+    ''' hands its text to Said, so that a test is never blocked by one.
     ''' </summary>
-    Function Modals(Act As Action) As List(Of String)
-        Dim Texts As New List(Of String)
+    Function ModalCloser(Said As Action(Of String)) As Timer
         Dim T As New Timer With {.Interval = 300}
         AddHandler T.Tick, Sub()
                                For Each F As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
                                    If F.Modal Then
-                                       Texts.Add(FormText(F))
+                                       Said(FormText(F))
                                        F.Close()
                                    End If
                                Next
                            End Sub
         T.Start()
-        Try
+        Return T
+    End Function
+
+    ''' <summary>
+    ''' Runs Act with a ModalCloser and returns the texts of the modal windows it closed.
+    ''' </summary>
+    Function Modals(Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Using T = ModalCloser(AddressOf Texts.Add)
             Act()
-        Finally
-            T.Stop()
-            T.Dispose()
-        End Try
+        End Using
         Return Texts
     End Function
 
-    Function FormText(F As Form) As String
+    Private Function FormText(F As Form) As String
         Dim S As String = F.Text
         For Each C As Control In F.Controls
             S &= " " & C.Text

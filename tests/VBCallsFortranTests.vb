@@ -38,16 +38,7 @@ Module VBCallsFortranHost
         If Args.Length = 0 OrElse Args(0) <> "vbcallsfortran" Then Return
         Dim F As New VBCallsFortran.Form1()
         F.Show()
-        Dim T As New Timer With {.Interval = 300}
-        AddHandler T.Tick, Sub()
-                               For Each M As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                                   If M.Modal Then
-                                       Console.WriteLine(FormText(M))
-                                       M.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
+        ModalCloser(Sub(S) Console.WriteLine(S))
         F.Button2.PerformClick()
     End Sub
 End Module
