@@ -32,6 +32,8 @@ R=$TOP/run
 layout "$R"
 cp 001_Create/src/bin/Release/net48/Create.exe* 003_Ready/src/bin/Release/net48/Ready.exe* "$R/"
 export MONO_HELP_VIEWER=$R/chm_viewer
+# Windows' Shell also finds a tool beside the .exe; Mono's looks only in the current folder and PATH.
+export PATH=$R:$PATH
 [ -e "$R/SlctModel.txt" ] || echo "(none)" > "$R/SlctModel.txt"
 display() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a "$@"; fi; }
 case "$1" in

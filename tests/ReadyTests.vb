@@ -27,6 +27,21 @@ Public Class ReadyTests
     End Sub
 
     <Fact>
+    Sub Each_Continue_goes_on_from_the_time_the_last_one_reached()
+        Using F = ReadyOnModel2()
+            Modals(Sub() Press(F.tbb_IVP_Calc_Run))
+            Modals(Sub() Press(F.tbb_IVP_Calc_Cont))
+            Assert.Empty(Modals(Sub() Press(F.tbb_IVP_Calc_Cont)))
+            Dim R = Rows(Path.Combine(CurDir(), "Results.rsl"))
+            Assert.Equal(20, R.First()(0), 6)
+            Assert.Equal(30, R.Last()(0), 6)
+            For Each Row In R
+                Assert.Equal(Math.Tanh(Row(0) + 0.5 * Math.Log(3)), Row(1), 3)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Sub Poincare_view_of_a_two_component_model_without_RoiPoi_draws()
         Using F = ReadyOnModel2()
             Modals(Sub() Press(F.tbb_IVP_Calc_Run))

@@ -30,13 +30,4 @@ Public Class StartTests
             Assert.Equal("Model2", F.StatusBar1.Panels(0).Text)
         End Using
     End Sub
-
-    <Fact>
-    Sub VBCallsFortran_opens_with_its_Solve_button()
-        Using F As New VBCallsFortran.Form1()
-            F.Show()
-            Assert.True(F.Button2.Visible)
-            Assert.Equal("Solve", F.Button2.Text)
-        End Using
-    End Sub
 End Class

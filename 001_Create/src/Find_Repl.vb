@@ -20,6 +20,7 @@ Public Class Find_Repl
     Private Sub frm_Find_Repl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         tbb_Replace.Enabled = False
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Form_Start.HideSeparators(Me)
     End Sub
     Private Sub tb_Find_Repl1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles tb_Find_Repl1.ButtonClick
         If e.Button Is tbb_Find Then FindNorm(1)

@@ -41,9 +41,10 @@ Partial Public Class Form_Start
 
     ''' <summary>
     ''' Mono lays a separator of these vertical toolbars out as tall as a button, which pushes the
-    ''' last buttons under the group boxes below them; there the separators are hidden.
+    ''' last buttons under the group boxes below them (and Find_Repl's Replace under its text boxes);
+    ''' there the separators are hidden.
     ''' </summary>
-    Private Sub HideSeparators(ByVal Parent As Control)
+    Friend Shared Sub HideSeparators(ByVal Parent As Control)
         For Each C As Control In Parent.Controls
             If TypeOf C Is ToolBar Then
                 For Each B As ToolBarButton In CType(C, ToolBar).Buttons

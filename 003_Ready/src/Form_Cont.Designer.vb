@@ -32,7 +32,7 @@ Partial Class Form_Cont
         Me.But_Yes.BackColor = System.Drawing.SystemColors.Control
         Me.But_Yes.Location = New System.Drawing.Point(20, 33)
         Me.But_Yes.Name = "But_Yes"
-        Me.But_Yes.Size = New System.Drawing.Size(40, 18)
+        Me.But_Yes.Size = New System.Drawing.Size(40, 22)
         Me.But_Yes.TabIndex = 2
         Me.But_Yes.Text = "Yes"
         '
@@ -41,7 +41,7 @@ Partial Class Form_Cont
         Me.But_No.BackColor = System.Drawing.SystemColors.Control
         Me.But_No.Location = New System.Drawing.Point(80, 33)
         Me.But_No.Name = "But_No"
-        Me.But_No.Size = New System.Drawing.Size(40, 18)
+        Me.But_No.Size = New System.Drawing.Size(40, 22)
         Me.But_No.TabIndex = 1
         Me.But_No.Text = "No"
         '

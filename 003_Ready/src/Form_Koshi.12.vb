@@ -297,9 +297,8 @@ Partial Public Class Form_Koshi
     '
     Private Sub [Continue]()
 
-        ' The run restarts from the previous end time. Flag 1 starts a new integration, and Xo
-        ' takes the last state.
-        F_Y(0) = Tmax
+        ' The run restarts from the previous end time, which Solve left in F_Y(0). Flag 1 starts
+        ' a new integration, and Xo takes the last state.
         I_Y(0) = 1
 
         For I = 0 To NComp
