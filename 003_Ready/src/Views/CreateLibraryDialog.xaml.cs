@@ -73,41 +73,8 @@ namespace Ready.Views
 
 			await System.Threading.Tasks.Task.Run(() =>
 			{
-				var files = Directory.EnumerateFiles(root, "*.*", SearchOption.AllDirectories);
-				// Count() walks the whole folder tree once just to size the progress bar. The
-				// foreach below then walks it a second time.
-				Information_ProgressMax.Value = files.Count();
-
-				foreach (var path in files)
-				{
-					Information_ProgressText.Value = path;
-					Information_ProgressValue.Value++;
-
-					if (BassManager.IsSoundFile(path))
-					{
-						// Get Sound(File) Infomation
-						SoundModel model = BassManager.GetSoundModel(path);
-
-						if (model != null)
-						{
-							// Get Wave Power(Amount)
-							BassManager.GetWavePower(model);
-
-							models.Add(model);
-							// The HashSet records each folder once, however many sound files it
-							// holds.
-							dirs.Add(Path.GetDirectoryName(path));
-						}
-					}
-
-					// Cancel is checked only after each file, so the file in progress always
-					// finishes first. A canceled scan saves nothing to the database.
-					if (_isCanceled)
-					{
-						this.Information_ProgressText.Value = "CANCELED";
-						return;
-					}
-				}
+				if (!ScanSounds(root, models, dirs, Information_ProgressMax, Information_ProgressValue,
+					Information_ProgressText, () => _isCanceled)) return;
 
 				if (!_isCanceled)
 				{
@@ -131,6 +98,53 @@ namespace Ready.Views
 			// Once _isProcessing is false, the next click on this button closes the dialog.
 			cancelButton.Content = "Close";
 			_isProcessing = false;
+		}
+
+		/// <summary>
+		/// Walks every file under folder and adds each readable sound to models and its folder to
+		/// dirs, showing the progress in the three properties. Returns false when isCanceled turned
+		/// true; UpdateLibraryDialog scans with it too.
+		/// </summary>
+		internal static bool ScanSounds(string folder, List<SoundModel> models, HashSet<string> dirs,
+			ReactivePropertySlim<double> progressMax, ReactivePropertySlim<double> progressValue,
+			ReactivePropertySlim<string> progressText, Func<bool> isCanceled)
+		{
+			var files = Directory.EnumerateFiles(folder, "*.*", SearchOption.AllDirectories);
+			// Count() walks the whole folder tree once just to size the progress bar. The
+			// foreach below then walks it a second time.
+			progressMax.Value = files.Count();
+
+			foreach (var path in files)
+			{
+				progressText.Value = path;
+				progressValue.Value++;
+
+				if (BassManager.IsSoundFile(path))
+				{
+					// Get Sound(File) Infomation
+					SoundModel model = BassManager.GetSoundModel(path);
+
+					if (model != null)
+					{
+						// Get Wave Power(Amount)
+						BassManager.GetWavePower(model);
+
+						models.Add(model);
+						// The HashSet records each folder once, however many sound files it
+						// holds.
+						dirs.Add(Path.GetDirectoryName(path));
+					}
+				}
+
+				// Cancel is checked only after each file, so the file in progress always
+				// finishes first. A canceled scan saves nothing to the database.
+				if (isCanceled())
+				{
+					progressText.Value = "CANCELED";
+					return false;
+				}
+			}
+			return true;
 		}
 
 		private void createButton_Click(object sender, RoutedEventArgs e)

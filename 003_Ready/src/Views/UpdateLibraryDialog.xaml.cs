@@ -9,7 +9,7 @@ using System.Windows;
 namespace Ready.Views
 {
     /// <summary>
-    /// Rescans one folder of a library, as CreateLibraryDialog scans a new one, and replaces the
+    /// Rescans one folder of a library with CreateLibraryDialog's scan, and replaces the
     /// stored sounds and directories of that folder with what the scan found.
     /// </summary>
     public partial class UpdateLibraryDialog : Window
@@ -57,34 +57,8 @@ namespace Ready.Views
 
             await System.Threading.Tasks.Task.Run(() =>
             {
-                var files = Directory.EnumerateFiles(directory, "*.*", SearchOption.AllDirectories);
-                Information_ProgressMax.Value = files.Count();
-
-                foreach (var path in files)
-                {
-                    Information_ProgressText.Value = path;
-                    Information_ProgressValue.Value++;
-
-                    if (BassManager.IsSoundFile(path))
-                    {
-                        SoundModel model = BassManager.GetSoundModel(path);
-
-                        if (model != null)
-                        {
-                            BassManager.GetWavePower(model);
-
-                            models.Add(model);
-                            dirs.Add(Path.GetDirectoryName(path));
-                        }
-                    }
-
-                    // A canceled scan leaves the stored library as it was.
-                    if (_isCanceled)
-                    {
-                        Information_ProgressText.Value = "CANCELED";
-                        return;
-                    }
-                }
+                if (!CreateLibraryDialog.ScanSounds(directory, models, dirs, Information_ProgressMax,
+                    Information_ProgressValue, Information_ProgressText, () => _isCanceled)) return;
 
                 Information_ProgressText.Value = "Save Library...";
 
