@@ -264,8 +264,9 @@ namespace Ready.Components
                 while ((stream.Read(chunkId, 0, 4) == 4) && (stream.Read(chunkSize, 0, 4) == 4))    // 各チャンクのIDとサイズを取得
                 {
                     // Where the next chunk begins, computed before this chunk's body is read. For
-                    // example, a header ending at offset 36 with size 16 gives 52.
-                    long dataStart = stream.Position + BitConverter.ToInt32(chunkSize);     // チャンクデータ開始位置
+                    // example, a header ending at offset 36 with size 16 gives 52; an odd size is
+                    // followed by one pad byte, so size 17 gives 54.
+                    long dataStart = stream.Position + BitConverter.ToInt32(chunkSize) + (BitConverter.ToInt32(chunkSize) & 1);     // チャンクデータ開始位置
                     switch (Encoding.GetEncoding(0).GetString(chunkId))
                     {
                         case "fmt ":
@@ -303,8 +304,13 @@ namespace Ready.Components
                                 int infoChunkSize = BitConverter.ToInt32(reader.ReadBytes(4), 0);
                                 string infoChunkData = Encoding.GetEncoding(0).GetString(reader.ReadBytes(infoChunkSize));
                                 // Each sub-entry costs its 8-byte header plus its data. The word
-                                // padding after odd-sized entries is not skipped.
+                                // padding after odd-sized entries is skipped.
                                 infoSize = infoSize - 8 - infoChunkSize;
+                                if ((infoChunkSize % 2 != 0) && (infoSize > 0))
+                                {
+                                    reader.ReadByte();
+                                    infoSize--;
+                                }
 
                                 switch (infoChunkId)
                                 {
@@ -482,9 +488,8 @@ namespace Ready.Components
             {
                 if (Bass.BASS_ChannelIsActive(_streamHandle) == BASSActive.BASS_ACTIVE_PAUSED)
                 {
-                    // BASS_ChannelPause is called on a paused channel here, using the same call
-                    // that paused it.
-                    Bass.BASS_ChannelPause(_streamHandle);
+                    // Continues the paused channel from where it stopped.
+                    Bass.BASS_ChannelPlay(_streamHandle, false);
                     OnResume?.Invoke(null, null);
                 }
             }
