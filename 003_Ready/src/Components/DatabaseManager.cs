@@ -495,9 +495,9 @@ namespace Ready.Components
             }
 
             string commandText = string.Empty;
-            // Prefix match: a directory and all of its subdirectories are returned, e.g. C:\Sounds
-            // matches C:\Sounds\Drums too.
-            commandText += " WHERE ( " + COLUMN_LIBRARYSOUND_DIRECTORYNAME + " LIKE '" + fileName.Replace("'", "''") + "%')";
+            // A directory and all of its subdirectories are returned, e.g. C:\Sounds matches
+            // C:\Sounds\Drums too, but not the sibling C:\Sounds2.
+            commandText += " WHERE " + DirectoryOrBelow(COLUMN_LIBRARYSOUND_DIRECTORYNAME, fileName);
 
             List<SoundModel> models = null;
 
@@ -515,26 +515,26 @@ namespace Ready.Components
         }
 
         /// <summary>
-        /// Deletes by library root and directory prefix, then vacuums so the file shrinks after
-        /// large waveform blobs are removed.
+        /// Deletes by library root and directory, subdirectories included, then vacuums so the
+        /// file shrinks after large waveform blobs are removed.
         /// </summary>
         public static void DeleteSounds(string libraryRoot, string directoryName)
         {
             List<string> sqlCommands = new List<string>();
-            sqlCommands.Add("DELETE FROM " + TABLE_LIBRARYSOUND + " WHERE " + COLUMN_LIBRARYSOUND_LIBRARYROOT + " LIKE '" + libraryRoot.Replace("'", "''") + "' AND " + COLUMN_LIBRARYSOUND_DIRECTORYNAME + " LIKE '" + directoryName.Replace("'", "''") + "%'");
+            sqlCommands.Add("DELETE FROM " + TABLE_LIBRARYSOUND + " WHERE " + COLUMN_LIBRARYSOUND_LIBRARYROOT + " LIKE '" + EscapeLike(libraryRoot) + "' ESCAPE '!' AND " + DirectoryOrBelow(COLUMN_LIBRARYSOUND_DIRECTORYNAME, directoryName));
             ExecuteNonQuery(sqlCommands);
 
             Vacuum();
         }
 
         /// <summary>
-        /// Deletes by the same prefix rule as DeleteSounds, so subdirectory entries go too, then
+        /// Deletes by the same directory rule as DeleteSounds, so subdirectory entries go too, then
         /// tells listeners the directory list changed.
         /// </summary>
         public static void DeleteDirectories(string libraryRoot, string fileName)
         {
             List<string> sqlCommands = new List<string>();
-            sqlCommands.Add("DELETE FROM " + TABLE_LIBRARYDIRECTORY + " WHERE " + COLUMN_LIBRARYDIRECTORY_LIBRARYROOT + " LIKE '" + libraryRoot.Replace("'", "''") + "' AND " + COLUMN_LIBRARYDIRECTORY_FILENAME + " LIKE '" + fileName.Replace("'", "''") + "%'");
+            sqlCommands.Add("DELETE FROM " + TABLE_LIBRARYDIRECTORY + " WHERE " + COLUMN_LIBRARYDIRECTORY_LIBRARYROOT + " LIKE '" + EscapeLike(libraryRoot) + "' ESCAPE '!' AND " + DirectoryOrBelow(COLUMN_LIBRARYDIRECTORY_FILENAME, fileName));
             ExecuteNonQuery(sqlCommands);
 
             Vacuum();
@@ -543,6 +543,17 @@ namespace Ready.Components
             {
                 OnUpdateDirectories.Invoke(null, null);
             }
+        }
+
+        private static string EscapeLike(string text)
+        {
+            return text.Replace("'", "''").Replace("!", "!!").Replace("%", "!%").Replace("_", "!_");
+        }
+
+        private static string DirectoryOrBelow(string column, string directory)
+        {
+            string escaped = EscapeLike(directory.TrimEnd(Path.DirectorySeparatorChar));
+            return "(" + column + " LIKE '" + escaped + "' ESCAPE '!' OR " + column + " LIKE '" + escaped + Path.DirectorySeparatorChar + "%' ESCAPE '!')";
         }
 
         private static void CheckTable()
