@@ -143,7 +143,7 @@ namespace Ready.Views
             UpdateColumnVisible();
 
             // ソートの矢印は消しておく
-            (descendArrow.Parent as StackPanel).Children.Clear();
+            (descendArrow.Parent as StackPanel).Children.Remove(descendArrow);
         }
 
         public void Copy()
@@ -404,15 +404,15 @@ namespace Ready.Views
         }
 
         /// <summary>
-        /// Runs when the name header loads and empties whatever panel holds descendArrow, so no
-        /// arrow shows before the first sort. SetupColumns does the same from the constructor; both
+        /// Runs when the name header loads and takes descendArrow out of whatever panel holds it,
+        /// so no arrow shows before the first sort. SetupColumns does the same from the constructor; both
         /// are needed because this handler can run again whenever the header is re-created.
         /// </summary>
         void ColumnHeader_Loaded(object sender, RoutedEventArgs e)
         {
             // 必要のないソートカラムは消しておく（バグなのか？他の方法がわからなかったので）
             if (descendArrow.Parent != null)
-                (descendArrow.Parent as StackPanel).Children.Clear();
+                (descendArrow.Parent as StackPanel).Children.Remove(descendArrow);
         }
 
         /// <summary>
@@ -443,11 +443,11 @@ namespace Ready.Views
                         {
                             // A UIElement can have only one visual parent, so each arrow must be
                             // removed from its old panel before it is added to the new one.
-                            // Clearing the whole panel also removes the header text in that panel.
+                            // Only the arrow is removed, so the header text in that panel stays.
                             if (ascendArrow.Parent != null)
-                                (ascendArrow.Parent as StackPanel).Children.Clear();
+                                (ascendArrow.Parent as StackPanel).Children.Remove(ascendArrow);
                             if (descendArrow.Parent != null)
-                                (descendArrow.Parent as StackPanel).Children.Clear();
+                                (descendArrow.Parent as StackPanel).Children.Remove(descendArrow);
 
                             if (source.SortDirection == ListSortDirection.Ascending)
                                 stackPanel.Children.Add(ascendArrow);
