@@ -1,6 +1,0 @@
-Namespace Ready
-Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
-End Class
-End Namespace
