@@ -64,7 +64,7 @@ Public Class Find_Repl
             ' With nothing selected, nothing is replaced but the search moves on.
             If .SelectedText <> "" Then .SelectedText = ReplaceWord.Text
         End With
-        FindNorm(TxtBox.SelectionStart + 2)
+        FindNorm(TxtBox.SelectionStart + 1)
     End Sub
     Private Sub Replace_All()
         Dim SPos, SLen As Integer
