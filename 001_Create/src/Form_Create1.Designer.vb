@@ -213,9 +213,9 @@ Partial Class Form_Create1
         '
         'TabPage_Equations
         '
+        Me.TabPage_Equations.Controls.Add(Me.RichTextBox1)
         Me.TabPage_Equations.Controls.Add(Me.Panel_Urav)
         Me.TabPage_Equations.Controls.Add(Me.ToolBar_Equa)
-        Me.TabPage_Equations.Controls.Add(Me.RichTextBox1)
         Me.TabPage_Equations.Location = New System.Drawing.Point(4, 22)
         Me.TabPage_Equations.Name = "TabPage_Equations"
         Me.TabPage_Equations.Size = New System.Drawing.Size(944, 645)
