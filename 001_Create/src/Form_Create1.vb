@@ -228,13 +228,13 @@ Public Class Form_Create1
             ' This only tests that the text parses as a number. Empty text throws and shows "Is
             ' Not Numeric".
             DNComp = Convert.ToDouble(txb_Ncomp.Text)
-            NComp = txb_Ncomp.Text
             ' Only negative values are rejected, so zero passes.
-            If NComp < 0 Then
+            If DNComp < 0 Then
                 MsgBox("NComp should be > 0")
                 txb_Ncomp.Focus()
                 Exit Sub
             End If
+            NComp = txb_Ncomp.Text
         Catch ex As Exception
             MsgBox("Is Not Numeric")
             txb_Ncomp.Focus()
@@ -274,12 +274,12 @@ Public Class Form_Create1
         Try
             Dim DNCoef As Double
             DNCoef = Convert.ToDouble(txb_Nparm.Text)
-            NPar = txb_Nparm.Text
-            If NPar < 0 Then
+            If DNCoef < 0 Then
                 MsgBox("NPar should be > 0")
                 txb_Nparm.Focus()
                 Exit Sub
             End If
+            NPar = txb_Nparm.Text
         Catch ex As Exception
             MsgBox("Is Not Numeric")
             txb_Nparm.Focus()
@@ -329,24 +329,29 @@ Public Class Form_Create1
         Environment.CurrentDirectory = CurDir_Create & "\Taldavel"
         ' Shell waits for Make_DLL.exe to exit, so the DLLs are present in OUTPUT before they are
         ' copied.
-        Dim x As Integer = Shell("Make_DLL.exe", AppWinStyle.NormalFocus, True)
+        Try
+            Dim x As Integer = Shell("Make_DLL.exe", AppWinStyle.NormalFocus, True)
 
-        '###############################################################################################
-        'copy files from "...\Taldavel\OUTPUT\.." to "...\Ready\.."
-        Dim OldCopyName As String = Module_Glob_Create.CurDir_Create & "\Taldavel\OUTPUT\Solve.dll"
+            '###############################################################################################
+            'copy files from "...\Taldavel\OUTPUT\.." to "...\Ready\.."
+            Dim OldCopyName As String = Module_Glob_Create.CurDir_Create & "\Taldavel\OUTPUT\Solve.dll"
 
-        Dim NewCopyName As String = Dir_NewModel_Re & "\Solve.dll"
+            Dim NewCopyName As String = Dir_NewModel_Re & "\Solve.dll"
 
-        System.IO.File.Copy(OldCopyName, NewCopyName, True)
+            System.IO.File.Copy(OldCopyName, NewCopyName, True)
 
-        OldCopyName = Module_Glob_Create.CurDir_Create & "\Taldavel\OUTPUT\RiSolve.dll"
+            OldCopyName = Module_Glob_Create.CurDir_Create & "\Taldavel\OUTPUT\RiSolve.dll"
 
-        NewCopyName = Dir_NewModel_Re & "\RiSolve.dll"
+            NewCopyName = Dir_NewModel_Re & "\RiSolve.dll"
 
-        System.IO.File.Copy(OldCopyName, NewCopyName, True)
-
-
-        Environment.CurrentDirectory = Module_Glob_Create.CurDir_Create
+            System.IO.File.Copy(OldCopyName, NewCopyName, True)
+        Catch e As Exception
+            Beep()
+            MsgBox("Error:  " & e.Message)
+            Exit Sub
+        Finally
+            Environment.CurrentDirectory = Module_Glob_Create.CurDir_Create
+        End Try
 
         '###############################################################################################
         'Read in the file "TaskList.txt"
