@@ -384,6 +384,10 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub mi_Solve_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mi_Solve.Click
+        If WorkDirCr = Nothing Then
+            MsgBox("Set a  'Name of Model',  press  'ENTER'  and try again")
+            Exit Sub
+        End If
         Environment.CurrentDirectory = CurDirCr_Create
         If JacobS = "Analytical" Then
             ' Analytical Jacobian passes argument 21, otherwise 22. The call waits so Solve.dll
@@ -405,6 +409,10 @@ Partial Public Class Form_Start
     End Sub
 
     Private Sub mi_RiSolve_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mi_RiSolve.Click
+        If WorkDirCr = Nothing Then
+            MsgBox("Set a  'Name of Model',  press  'ENTER'  and try again")
+            Exit Sub
+        End If
         Environment.CurrentDirectory = CurDirCr_Create
         ' Waits for the batch so RiSolve.dll exists before it is copied into the model folder.
         Shell("make_risolve_dll.bat 0", AppWinStyle.NormalFocus, True)
@@ -486,7 +494,8 @@ Partial Public Class Form_Start
 
         ' The first line of Neq.mpl is the component count and sizes both arrays (indexes
         ' 0..NComp).
-        NComp = CInt(SR.ReadLine) : SR.Close()
+        Dim NCompLine As String = SR.ReadLine() : SR.Close()
+        NComp = CInt(NCompLine)
         txb_NComp.Text = NComp
         ReDim Comp1Val(NComp), Comp1Nam(NComp)
 
@@ -605,16 +614,19 @@ Partial Public Class Form_Start
         SR = New StreamReader("Temp.rtb")
 
         SW = New StreamWriter(WorkDirCr & "\Comp.cmp")
-        For I = 1 To NComp
-            ' Each edited line splits on apostrophes into prefix, value and name, e.g. " xo(0001)
-            ' = ' 1.000000E-008        ' X1" gives Words(1) = value and Words(2) = name. The box
-            ' needs at least NComp such lines.
-            Words = (SR.ReadLine).Split("'"c)
-            ' Writes "value    '    name", the same layout Comp1_Read splits on the apostrophe.
-            SW.WriteLine(Trim(Words(1)) & "    '    " & Trim(Words(2)))
-        Next
-        SW.Close()
-        SR.Close()
+        Try
+            For I = 1 To NComp
+                ' Each edited line splits on apostrophes into prefix, value and name, e.g. " xo(0001)
+                ' = ' 1.000000E-008        ' X1" gives Words(1) = value and Words(2) = name. The box
+                ' needs at least NComp such lines.
+                Words = (SR.ReadLine).Split("'"c)
+                ' Writes "value    '    name", the same layout Comp1_Read splits on the apostrophe.
+                SW.WriteLine(Trim(Words(1)) & "    '    " & Trim(Words(2)))
+            Next
+        Finally
+            SW.Close()
+            SR.Close()
+        End Try
 
         rtb_Comp1.BackColor = Clr(1)
 
