@@ -14,8 +14,9 @@ Partial Public Class Form_Start
 
         ' The first line of Nparam.mpl is converted implicitly to Integer. A non-numeric line
         ' throws.
-        NParm = SR.ReadLine()
+        Dim NParmLine As String = SR.ReadLine()
         Call SR.Close()
+        NParm = NParmLine
         txb_NParm.Text = NParm
 
         ReDim Parm1Val(0 To NParm), Parm1Nam(0 To NParm)
@@ -86,15 +87,18 @@ Partial Public Class Form_Start
         rtb_Parm1.SaveFile("Temp.rtb", RichTextBoxStreamType.PlainText)
         SR = New StreamReader("Temp.rtb")
         SW = New StreamWriter(WorkDirCr & "\Parm.prm")
-        For I = 1 To NParm
-            Words = SR.ReadLine().Split("'"c)
-            ' The save parse relies on the display layout: Words(0) is the "  p(0001) = " prefix,
-            ' Words(1) the value and Words(2) the description. Anything after a third apostrophe
-            ' in a line is dropped, so descriptions must not contain one.
-            SW.WriteLine(Trim(Words(1)) & "    '    " & Trim(Words(2)))
-        Next I
-        Call SW.Close()
-        Call SR.Close()
+        Try
+            For I = 1 To NParm
+                Words = SR.ReadLine().Split("'"c)
+                ' The save parse relies on the display layout: Words(0) is the "  p(0001) = " prefix,
+                ' Words(1) the value and Words(2) the description. Anything after a third apostrophe
+                ' in a line is dropped, so descriptions must not contain one.
+                SW.WriteLine(Trim(Words(1)) & "    '    " & Trim(Words(2)))
+            Next I
+        Finally
+            Call SW.Close()
+            Call SR.Close()
+        End Try
         rtb_Parm1.BackColor = Clr(1)
     End Sub
 #End Region
@@ -133,7 +137,7 @@ Partial Public Class Form_Start
         '.........................
         SR1 = New StreamReader(CurDirCr_Create & "\Meth0_Num_IVP_1.mt0")
         SR2 = New StreamReader(CurDirCr_Create & "\Meth0_Dscr_IVP_1.mt0")
-        Panel_Meth0.Controls.Clear()
+        Call ClearDispose(Panel_Meth0)
         ' Columns are laid out as number at x=0 (23 px), description at x=24 (641 px) and value at
         ' x=666 (154 px). Rows are 18 px apart.
         Call tbxMeth(11, SR1, tbxMeth0Num, 0, 25, Panel_Meth0)
@@ -162,7 +166,7 @@ Partial Public Class Form_Start
         '.........................
         SR1 = New StreamReader(CurDirCr_Create & "\Meth1_Num_SS_1.mt1")
         SR2 = New StreamReader(CurDirCr_Create & "\Meth1_Dsc_SS_1.mt1")
-        Panel_Meth1.Controls.Clear()
+        Call ClearDispose(Panel_Meth1)
         Call tbxMeth(8, SR1, tbxMeth1Num, 0, 25, Panel_Meth1)
         Call tbxMeth(8, SR2, tbxMeth1Dsc, 24, 643, Panel_Meth1)
         Call SR1.Close() : Call SR2.Close()
@@ -200,7 +204,7 @@ Partial Public Class Form_Start
             str_Dscr(I) = SR2.ReadLine
         Next I
 
-        Panel_Meth2.Controls.Clear()
+        Call ClearDispose(Panel_Meth2)
         Call tbxMeth2(SR1, tbxMeth2Num, 0, 25, str_Num, Panel_Meth2)
         Call tbxMeth2(SR2, tbxMeth2Dsc, 24, 643, str_Dscr, Panel_Meth2)
         Call SR1.Close() : Call SR2.Close()
@@ -266,6 +270,7 @@ Partial Public Class Form_Start
         '-----------------------------------------------------------
         If txb_NComp.Text = "" Then
             MsgBox("Set a  'Number of components'  and press  'ENTER'")
+            Call SR.Close()
             Exit Sub
         End If
         ' CInt throws if the text is not a number.
@@ -278,7 +283,7 @@ Partial Public Class Form_Start
         Next I
         Call SR.Close()
 
-        Panel_for_G.Controls.Clear()
+        Call ClearDispose(Panel_for_G)
         ' Odd boxes are 54 px wide and advance by 56, even boxes 55 px and advance by 55. Starting
         ' at -55, lefts are 1, 56, 112, 167, …
         Dim Left_2 As Integer = -55, OstD2 As Integer
@@ -402,6 +407,11 @@ Partial Public Class Form_Start
             SR = New StreamReader(.FileName)
         End With
     End Sub
+    Private Sub ClearDispose(ByVal Panel_r As Panel)
+        Do While Panel_r.Controls.Count > 0
+            Panel_r.Controls(0).Dispose()
+        Loop
+    End Sub
 
 #End Region
 
@@ -418,8 +428,8 @@ Partial Public Class Form_Start
                 .Text = FileMeth_r(I)
                 .TextAlign = HorizontalAlignment.Left
                 .Font = txtFont_CN
-                ' Handlers are attached to each new box. The previous boxes leave the panel
-                ' through Controls.Clear before new ones are made.
+                ' Handlers are attached to each new box. The previous boxes are disposed by
+                ' ClearDispose before new ones are made.
                 AddHandler .KeyPress, AddressOf TheHandler0
                 AddHandler .Leave, AddressOf TheHandler
             End With
