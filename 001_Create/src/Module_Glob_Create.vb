@@ -18,7 +18,7 @@ Module Module_Glob_Create
  ''' <summary>
  ''' Declare with no charset marshals strings as ANSI, which matches the HtmlHelpA entry point.
  ''' </summary>
- Declare Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Long, ByVal pszFile As String, ByVal uCommand As Long, ByVal dwData As Long) As Long
+ Declare Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As IntPtr, ByVal pszFile As String, ByVal uCommand As Integer, ByVal dwData As IntPtr) As Long
 
  ''' <summary>
  ''' Command codes passed as uCommand to HtmlHelp.
