@@ -216,20 +216,21 @@ Partial Public Class Form1
     Private Sub ReadComp(ByVal Flag As String)
         Dim i As Integer
         'Set numbers of components
-        pnl_IniDat.Controls.Clear()
-        pnl_IniDat.Controls.Add(Me.lblIniDat)
         If Flag = "Read" Then
             Dim OpenFileDialog As New OpenFileDialog
             With OpenFileDialog
                 .InitialDirectory = CurDir_Model
                 .Filter = "Component files (*.cmp)|*.cmp|All Files|*.*"
-                ' On Cancel the panel has already been cleared down to its heading, and Read_Comp
+                ' On Cancel the panel keeps its current rows, and Read_Comp
                 ' is left unchanged.
                 If .ShowDialog = DialogResult.Cancel Then Exit Sub
                 SR = New System.IO.StreamReader(.FileName)
             End With
         End If
+        pnl_IniDat.Controls.Clear()
+        pnl_IniDat.Controls.Add(Me.lblIniDat)
         'Create Names, Values, 3D for components 
+        Try
         For i = 1 To NComp
             lblNameComp(i) = New System.Windows.Forms.Label
             With lblNameComp(i)
@@ -266,7 +267,9 @@ Partial Public Class Form1
                 AddHandler .Leave, AddressOf TheHandler
             End With
         Next
-        SR.Close()
+        Finally
+            SR.Close()
+        End Try
         Read_Comp = 1
     End Sub
 
@@ -310,8 +313,14 @@ Partial Public Class Form1
             End With
             ' Names.nms gives one name per parameter, read in step with the .prm lines. In default
             ' mode the name labels stay blank.
-            SR1 = New System.IO.StreamReader(CurDir_Model & "\Names.nms")
+            Try
+                SR1 = New System.IO.StreamReader(CurDir_Model & "\Names.nms")
+            Catch
+                SR.Close()
+                Throw
+            End Try
         End If
+        Try
         ' With no parameters no rows are built and the panel shows only its heading.
         If NParm <> 0 Then
             For i = 1 To NParm
@@ -357,10 +366,11 @@ Partial Public Class Form1
                 End With
             Next
         End If
-        SR.Close()
-        ' In a single-line If every statement after the colon is conditional. Both the close and
-        ' Read_Para = 2 happen only for "Read".
-        If Flag = "Read" Then SR1.Close() : Read_Para = 2
+        Finally
+            SR.Close()
+            If Flag = "Read" Then SR1.Close()
+        End Try
+        If Flag = "Read" Then Read_Para = 2
 
 
     End Sub
@@ -471,11 +481,15 @@ Partial Public Class Form1
                     Case 1
                         MsgBox("Is Not given data 'Parameters' and 'Method'")
                         Exit Sub
+                    Case Else
+                        MsgBox("Is Not given data 'Components'")
+                        Exit Sub
                 End Select
                 ViewComp()
 
             Case 5
                 DataInput(0)
+                If Math.Abs(H) < 1.0E-33 Then Exit Sub
                 Select Case DiagName
                     Case "Xi(t)"
                         InitGrid_I()
@@ -496,6 +510,7 @@ Partial Public Class Form1
             Case 7
                 ' Continue passes 1 where Run passes 0.
                 DataInput(1)
+                If Math.Abs(H) < 1.0E-33 Then Exit Sub
                 [Continue]()
                 If DiagName = "3_D" And Not Kg = 0 Then RunGen()
             Case 9
