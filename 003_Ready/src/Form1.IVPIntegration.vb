@@ -324,6 +324,7 @@ Partial Public Class Form1
 
         '----Create_Opt_Graph----
 
+        If objGraph_I IsNot Nothing Then objGraph_I.Dispose()
         If Opt_Graph = "Stable" Then
             ' "Stable" draws into a bitmap held by the Image property, so the picture survives
             ' repaints. The other branch draws straight on screen, and that drawing is lost when
@@ -374,6 +375,7 @@ Partial Public Class Form1
             End If
 
         End With
+        PenAx.Dispose()
 
         'Declaration_of_scale_factor
         Bm = intTemp
@@ -402,7 +404,9 @@ Partial Public Class Form1
         myBitmap = New Bitmap(PBox.Width, PBox.Height)
         'Coordination of the class Bitmap with hung property Image
         '        (INPUT OUTPUT) of the class PictureBox
+        Dim oldImage As Image = PBox.Image
         PBox.Image = myBitmap
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         'Create of the class  Graphics objects coordinated with the class
         'Bitmap-helper to use operable object of the type GDI_of_plus to
         'draw on the class Bitmap at the account of instance
@@ -423,8 +427,8 @@ Partial Public Class Form1
             ' Every array is passed from its first element except p, which starts at p(1).
             ' Parameter 1 is the first value the solver sees, and p(0) is never passed.
             Solve(F_Y(0), F_Param(0), I_Param(0), I_Y(0), p(1))
-            ' A failure code only raises a message box. The loop goes on, and ORV still writes and
-            ' draws the step.
+            ' A failure code raises a message box and ends the loop before ORV writes and draws
+            ' the step.
             If I_Y(0) = -1 Then _
             MsgBox("Excess work done on this call (perhaps wrong MF)")
             If I_Y(0) = -2 Then _
@@ -439,6 +443,7 @@ Partial Public Class Form1
             If I_Y(0) = -6 Then _
             MsgBox("Error weight became zero during problem" & vbNewLine & _
             "(solution component i vanished, and ATOL or ATOL(i) = 0)")
+            If I_Y(0) < 0 Then Exit For
 
             '----ORV i -го приращения----
             If i <= LTmax Then ORV(i, F_Y)
@@ -518,8 +523,9 @@ Partial Public Class Form1
         SR.ReadLine()
         SR.ReadLine()
 
-        For j = 1 To LTmax
+        For j = 0 To LTmax
             StrS = SR.ReadLine()
+            If StrS Is Nothing Then Exit For
 
             ' Each row written by ORV is split on the apostrophe. Field 0 is the step number,
             ' field 1 the time, and fields 2 to NComp + 1 the components, hence the index 1 + y.
