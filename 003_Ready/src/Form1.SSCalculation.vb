@@ -265,6 +265,7 @@ Partial Public Class Form1
     Private Sub Massiv_R()
         Dim FS As New System.IO.FileStream(CurDir_Model & "\" & "stability.dat", IO.FileMode.Open)
         SR = New System.IO.StreamReader(FS)
+        Try
 
         SR.ReadLine()
         Num_Resch = 0
@@ -286,6 +287,7 @@ Partial Public Class Form1
         ' The second pass re-reads from the start and skips the header line again, so row i of XIJ
         ' lines up with the i-th data line counted above.
         FS.Seek(0, IO.SeekOrigin.Begin)
+        SR.DiscardBufferedData()
         SR.ReadLine()
         For i = 1 To Num_Resch
             Line_Str = SR.ReadLine()
@@ -297,8 +299,10 @@ Partial Public Class Form1
                 XIJ(i, j) = CDbl(rez(2 + j * 2))
             Next
         Next
-        SR.Close()
-        FS.Close()
+        Finally
+            SR.Close()
+            FS.Close()
+        End Try
     End Sub
 
     Private Sub Draw_R()
@@ -528,6 +532,10 @@ Partial Public Class Form1
                 .DrawLine(penSG, P7, P4)
                 .DrawLine(penSG, P4, P5)
             End If
+            penR.Dispose()
+            penG.Dispose()
+            penB.Dispose()
+            penSG.Dispose()
         End With
     End Sub
 
