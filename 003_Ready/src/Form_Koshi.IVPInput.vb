@@ -291,11 +291,11 @@ Partial Public Class Form_Koshi
         End If
         If e.Button Is tbb_IVP_Calc_Run Then
             DataInput(0)
-            Run_IVP()
+            If Math.Abs(H) >= 1.0E-33 Then Run_IVP()
         End If
         If e.Button Is tbb_IVP_Calc_Cont Then
             DataInput(1)
-            [Continue]()
+            If Math.Abs(H) >= 1.0E-33 Then [Continue]()
         End If
         If e.Button Is tbb_IVP_Calc_Up Then
             ' Up lowers Te and Down raises it. Both angles are clamped to eps..Peps before the
@@ -392,7 +392,10 @@ Partial Public Class Form_Koshi
 
         SR = New StreamReader(WorkDirRe & "\Results.rsl")
         SaveFilDial("Results*.rsl|Results*.rsl|All Files|*.*", "Results", CNCL)
-        If CNCL Then Exit Sub
+        If CNCL Then
+            SR.Close()
+            Exit Sub
+        End If
 
         ' Copies two lines plus one per step, e.g. LTmax 1000 copies 1002 lines. LTmax comes from
         ' the last DataInput.
@@ -409,7 +412,10 @@ Partial Public Class Form_Koshi
 
         SR = New StreamReader(WorkDirRe & "\MinMax.rsl")
         SaveFilDial("MinMax*.rsl|MinMax*.rsl|All Files|*.*", "MinMax", CNCL)
-        If CNCL Then Exit Sub
+        If CNCL Then
+            SR.Close()
+            Exit Sub
+        End If
 
         For I = 1 To 3
             SW.WriteLine(SR.ReadLine)
@@ -488,6 +494,8 @@ Partial Public Class Form_Koshi
             DiagName = "3d_Phas"
             tbb_IVP_Calc_Cont.Enabled = False
             Turn_On()
+            gb_Poin_HP.Hide()
+            gb_NumCol.Show()
 
         End If
 
