@@ -90,6 +90,7 @@ Partial Public Class Form_Koshi
         Dim xOcOs As Object = Зазор_Лев + WidInObl
         Dim OsRec_A As New Rectangle(Зазор_Лев, Зазор_Вер, WidInObl, HeiInObl)
         Dim Pen As Pen
+        Dim LblBrush As New SolidBrush(Clr(0))
         Dim t As Double
         Dim ii_t As Integer, D_Pix As Double, x_Pix As Integer, xs_Pix As Integer, AscisS As String
 
@@ -100,6 +101,7 @@ Partial Public Class Form_Koshi
 
         ' In this mode the plot is drawn straight on the control and is lost on repaint. Otherwise
         ' it goes into a new bitmap kept as the box's Image.
+        If objGraph_I IsNot Nothing Then objGraph_I.Dispose()
         If rbt_Temp_IVP.Checked Then
             objGraph_I = PictureBox_Graph.CreateGraphics
         Else
@@ -136,7 +138,7 @@ Partial Public Class Form_Koshi
                 t = Tmin + ii_t * i_tOs
                 xs_Pix = Зазор_Лев - 27 + ii_t * D_Pix
                 AscisS = t.ToString("0.00E+0")
-                .DrawString(AscisS, txtFont1, New SolidBrush(Clr(0)), xs_Pix, yOcOs + 2)
+                .DrawString(AscisS, txtFont1, LblBrush, xs_Pix, yOcOs + 2)
 
                 '--- Подготовка рисования сетки по оси t ---'
                 If ii_t = Колон Then Exit For 'Colon - длина интервала сетки
@@ -159,7 +161,7 @@ Partial Public Class Form_Koshi
                 OrdinS = ytOs.ToString("0.00E+0")
                 ' A leading space lines up non-negative labels with negative ones.
                 If ytOs >= 0 Then OrdinS = " " & OrdinS
-                .DrawString(OrdinS, txtFont1, New SolidBrush(Clr(0)), 0, yt_Pix)
+                .DrawString(OrdinS, txtFont1, LblBrush, 0, yt_Pix)
 
                 If ii_t = Строк Then Exit For
                 For jp = 0 To Шкала
@@ -175,6 +177,8 @@ Partial Public Class Form_Koshi
             .DrawString("t", txtFont1, Brushes.Black, xOcOs + 7, yOcOs - 12)
 
         End With
+        Pen.Dispose()
+        LblBrush.Dispose()
 
         '------------ Сетка Вычислена !!!  ---------------'
         Am = WidInObl / (Tmax - Tmin)
@@ -200,6 +204,7 @@ Partial Public Class Form_Koshi
         Dim pЕн As Pen
         Dim Iph, IphX, IphY As Integer
 
+        If objGraph_I IsNot Nothing Then objGraph_I.Dispose()
         If rbt_Temp_IVP.Checked Then
             objGraph_I = PictureBox_Graph.CreateGraphics
         Else
@@ -236,6 +241,7 @@ Partial Public Class Form_Koshi
             .DrawString(XmaxS(1), txtFont1, Brushes.Black, xОцОс - 30, yОцОс + 1)
 
         End With
+        pЕн.Dispose()
 
         '------------ Сетка Вычислена !!!  ---------------'
         Cm(1) = ВидсИнОбл / XmaXmi(1)
@@ -248,8 +254,10 @@ Partial Public Class Form_Koshi
     Private Sub GetGraphicsObject(ByVal PBox As PictureBox, _
                     ByRef objGr As Graphics)
         ' A new bitmap is made on every call and replaces the previous Image.
+        Dim OldImg As Image = PBox.Image
         Dim Bmp As New Bitmap(PBox.Width, PBox.Height)
         PBox.Image = Bmp
+        If OldImg IsNot Nothing Then OldImg.Dispose()
         objGr = Graphics.FromImage(Bmp)
     End Sub
     '
@@ -379,7 +387,7 @@ Partial Public Class Form_Koshi
 
             Solve(F_Y(0), F_Param(0), I_Param(0), I_Y(0), p(1))
 
-            ' A negative flag only shows a message. The loop goes on and still records F_Y for
+            ' A negative flag shows a message and ends the loop without recording F_Y for
             ' this step.
             If I_Y(0) = -1 Then MsgBox("Excess work done on this call " & _
             "(perhaps wrong MF)")
@@ -395,6 +403,7 @@ Partial Public Class Form_Koshi
             If I_Y(0) = -6 Then MsgBox("Error weight became zero during " & _
             "problem" & vbNewLine & "(solution component i vanished, and " & _
             "ATOL or ATOL(i) = 0)")
+            If I_Y(0) < 0 Then Exit For
 
             If iStep <= LTmax Then ORV(iStep, F_Y)              ' Заполнение массивов
         Next iStep
@@ -456,7 +465,8 @@ Partial Public Class Form_Koshi
         For I = 0 To LTmax
             Str = SR.ReadLine 'Считываем строку из файла Results.rsl с номером I
             ' Component J is taken from Words(J), so Words(0) is skipped. If the file has fewer
-            ' than LTmax + 1 data rows, Str is Nothing and Split throws.
+            ' than LTmax + 1 data rows, reading stops at its end.
+            If Str Is Nothing Then Exit For
             Words = Str.Split(" ") ' Разделяем строку в массив Words() (разделитель пробел)
             For J = 1 To NComp
                 XYZ_I(I, J) = Words(J) 'Получаем массив из файла Results.rsl
