@@ -29,6 +29,7 @@ Partial Public Class Form_Koshi
 
         ' From here on only the 2-D diagrams Phys and Phas are drawn.
         If RadioButton_Thin.Checked = True Then W_pen_ll = 1 Else W_pen_ll = 2
+        If pen_ll IsNot Nothing Then pen_ll.Dispose()
 
         If RadioButton_Two.Checked = True Then
             ' LL goes from 0 at the first step to 1 at LTmax, fading from (255, 0, 255) to (0,
@@ -168,11 +169,13 @@ Partial Public Class Form_Koshi
         Dim X1(NComp) As Double
 
 
-        For I = 1 To Ncomp
-            X1(I) = SR.ReadLine
-        Next I
-
-        SR.Close()
+        Try
+            For I = 1 To Ncomp
+                X1(I) = SR.ReadLine
+            Next I
+        Finally
+            SR.Close()
+        End Try
 
         Grid_Unrl(PictureBox_Unroll, objGraph_U, "Stat")
 
@@ -319,6 +322,7 @@ Partial Public Class Form_Koshi
         If rbt_Temp_IVP.Checked = True Then
             ' CreateGraphics draws straight on the screen; the picture is lost when the control
             ' repaints.
+            If objGraph_I IsNot Nothing Then objGraph_I.Dispose()
             objGraph_I = PictureBox_Graph.CreateGraphics
         Else
             GetGraphicsObject(PictureBox_Graph, objGraph_I)
@@ -411,6 +415,7 @@ Partial Public Class Form_Koshi
                 W_pen_ll = 2
             End If
 
+            If pen_ll IsNot Nothing Then pen_ll.Dispose()
             If RadioButton_Two.Checked = True Then
                 LL = I / LTmax
                 MM = 1.0# - LL
@@ -592,7 +597,7 @@ Partial Public Class Form_Koshi
     Private Sub k1DrawLine()
         For J As Integer = 1 To K
             If J > 1 Then
-                objGraph_I.DrawLine(New Pen(Color.LightGray), newx(Rrp(J - 1)), newy(Srp(J - 1)), newx(Rrp(J)), newy(Srp(J)))
+                objGraph_I.DrawLine(Pens.LightGray, newx(Rrp(J - 1)), newy(Srp(J - 1)), newx(Rrp(J)), newy(Srp(J)))
 
             End If
         Next
@@ -678,9 +683,13 @@ Partial Public Class Form_Koshi
                 End If
 
                 If RadioButton_Thin.Checked = True Then
-                    objGraph_I.DrawEllipse(New Pen(PointColor, 1), newx(x0) - 3, newy(y0) - 3, 6, 6)
+                    Using pn As New Pen(PointColor, 1)
+                        objGraph_I.DrawEllipse(pn, newx(x0) - 3, newy(y0) - 3, 6, 6)
+                    End Using
                 Else
-                    objGraph_I.DrawEllipse(New Pen(PointColor, 2), newx(x0) - 3, newy(y0) - 3, 6, 6)
+                    Using pn As New Pen(PointColor, 2)
+                        objGraph_I.DrawEllipse(pn, newx(x0) - 3, newy(y0) - 3, 6, 6)
+                    End Using
                 End If
 
             End If
