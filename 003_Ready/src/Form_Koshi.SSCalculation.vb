@@ -173,9 +173,12 @@ Partial Public Class Form_Koshi
         If CNCL Then Return
         ' Reads NC1+1 solution values into F_Y(0..NC1), then NParm parameters. The file must list
         ' them in that order.
-        For I = 0 To NC1 : F_Y(I) = CDbl(SR.ReadLine) : Next
-        For I = 1 To NParm : p(I) = CDbl(SR.ReadLine) : Next
-        SR.Close()
+        Try
+            For I = 0 To NC1 : F_Y(I) = CDbl(SR.ReadLine) : Next
+            For I = 1 To NParm : p(I) = CDbl(SR.ReadLine) : Next
+        Finally
+            SR.Close()
+        End Try
         ' Run becomes available only after an initial approximation has been loaded.
         tbb_SS_Calc_Run.Enabled = True
     End Sub
@@ -423,9 +426,9 @@ EndCalc:
         If e.Button Is tbb_SS_Stab_Draw Then
             If txb_IComp.Text = "" Then MsgBox("Set  'IComp'  and try again ") : Exit Sub
             IComp = CInt(txb_IComp.Text)
-            ' Only values above NComp are rejected here.
-            If IComp > NComp Then
-                MsgBox("Should be:" + vbCrLf + "IComp" + " <= " + CStr(NComp) + vbCrLf + "Try again")
+            ' Only values from 1 to NComp are accepted here.
+            If IComp < 1 Or IComp > NComp Then
+                MsgBox("Should be:" + vbCrLf + "1 <= IComp" + " <= " + CStr(NComp) + vbCrLf + "Try again")
                 Exit Sub
             End If
             Call Prepar()
@@ -452,14 +455,17 @@ EndCalc:
 
         SR = New System.IO.StreamReader(WorkDirRe + "\results.dat")
         SR.ReadLine()
-        For I = 1 To NStat
-            ' Split on single spaces means repeated or leading spaces create empty entries and
-            ' shift the column numbers. Word 1 is taken as the parameter and word IComp+1 as the
-            ' component.
-            Str = SR.ReadLine : Words = Split(Str, " ")
-            AlphS(I) = CDbl(Words(1)) : CompS(I) = CDbl(Words(IComp + 1))
-        Next
-        SR.Close()
+        Try
+            For I = 1 To NStat
+                ' Split on single spaces means repeated or leading spaces create empty entries and
+                ' shift the column numbers. Word 1 is taken as the parameter and word IComp+1 as the
+                ' component.
+                Str = SR.ReadLine : Words = Split(Str, " ")
+                AlphS(I) = CDbl(Words(1)) : CompS(I) = CDbl(Words(IComp + 1))
+            Next
+        Finally
+            SR.Close()
+        End Try
 
         SR = New System.IO.StreamReader(WorkDirRe + "\HTMLresults.dat")
         ' HTMLresults.dat has 11 header lines. Its row count is assumed equal to NStat from
