@@ -299,11 +299,11 @@ Partial Public Class Form_Koshi
         '*************************************************************************
         '           Чтение файла начальных приближений Parm*.prm
         '*************************************************************************
-        ReDim tbxCompArrNam1(NComp), tbxCompVal1(NComp), tbxCompSpcNam1(NComp)
         ' Cancelling this dialog skips the components, but the parameter dialog below still opens.
         OpenFilDial("StaSol*.txt|StaSol*.txt|All Files|*.*", 0, CNCL)
         If Not CNCL Then
             Me.Panel9_Comp.Controls.Clear()
+            ReDim tbxCompArrNam1(NComp), tbxCompVal1(NComp), tbxCompSpcNam1(NComp)
             tbxCoPa("ArrNam", NComp, Me.tbxCompArrNam1, 0, 89, "  x(", Me.Panel9_Comp)
             tbxCoPa("Val", NComp, Me.tbxCompVal1, 88, 157, Str, Me.Panel9_Comp)
             tbxCoPa("SpcNam", NComp, Me.tbxCompSpcNam1, 244, 542, Str, Me.Panel9_Comp)
@@ -319,10 +319,10 @@ Partial Public Class Form_Koshi
             SR.Close()
         End If
 
-        ReDim tbxParmArrNam1(NParm), tbxParmVal1(NParm), tbxParmSpcNam1(NParm)
         ' Cancelling here leaves any components just loaded on screen.
         OpenFilDial("Parm*.prm|Parm*.prm|All Files|*.*", 0, CNCL) : If CNCL Then Exit Sub
         Me.Panel10_Parm.Controls.Clear()
+        ReDim tbxParmArrNam1(NParm), tbxParmVal1(NParm), tbxParmSpcNam1(NParm)
         tbxCoPa("ArrNam", NParm, Me.tbxParmArrNam1, 0, 89, "  p(", Me.Panel10_Parm)
         tbxCoPa("Val", NParm, Me.tbxParmVal1, 88, 157, Str, Me.Panel10_Parm)
         tbxCoPa("SpcNam", NParm, Me.tbxParmSpcNam1, 244, 542, Str, Me.Panel10_Parm)
@@ -396,12 +396,16 @@ Partial Public Class Form_Koshi
         ' CreateGraphics draws straight onto the control, so the picture disappears the next time
         ' the control repaints.
         If rbt_Temp_SS.Checked Then
+            If objGraph_SSS IsNot Nothing Then objGraph_SSS.Dispose()
             objGraph_SSS = PictureBox_SSS.CreateGraphics()
         Else
             GetGraphicsObject(PictureBox_SSS, objGraph_SSS)
         End If
         objGraph_SSS.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         If Graf = "SSol" Then
+            If objGraph_IN IsNot Nothing Then objGraph_IN.Dispose()
+            If objGraph_NS IsNot Nothing Then objGraph_NS.Dispose()
+            If objGraph_QM IsNot Nothing Then objGraph_QM.Dispose()
             objGraph_IN = pcb_IN.CreateGraphics()
             objGraph_NS = pcb_NS.CreateGraphics()
             objGraph_QM = pcb_QM.CreateGraphics()
