@@ -38,6 +38,12 @@ Public Class CreateTests
                 Find.Close()
                 F.rtb_Comp1.Text = "ab x ab"
             Next
+            ' Replace selects the match that follows the replaced text at once.
+            F.rtb_Comp1.Text = "abab"
+            F.rtb_Comp1.Select(0, 2)
+            Assert.Empty(Modals(Sub() Press(Find.tbb_Replace)))
+            Assert.Equal("cdab", F.rtb_Comp1.Text)
+            Assert.Equal(2, F.rtb_Comp1.SelectionStart)
         End Using
     End Sub
 
@@ -81,6 +87,12 @@ Public Class ModelToolTests
     <Fact>
     Sub Solve_and_RiSolve_builds_put_the_libraries_into_the_model_folder()
         Dim D = NewRunFolder()
+        Using F As New Create.Form_Start()
+            F.Show()
+            For Each Item In {F.mi_Solve, F.mi_RiSolve}
+                Assert.Contains("Set a  'Name of Model'", String.Join("|", Modals(Sub() Item.PerformClick())))
+            Next
+        End Using
         Using F = CreateModel("M", 1, 1, "f[1] := -p[1]*x[1];")
             F.mi_Solve.PerformClick()
             Assert.True(File.Exists(Path.Combine(D, "M/Solve.dll")))

@@ -23,6 +23,13 @@ Public Class ReadyTests
                 Assert.Equal(0.5 * Math.Exp(-2 * T), Row(2), 3)
             Next
             Assert.Equal(10, R.Last()(0), 6)
+            ' With one solver step allowed a call (fields 15 and 23), the first failure ends the run.
+            Dim Meth = CType(Member(F, "tbxMeth0Val"), TextBox())
+            Meth(15).Text = "1" : Meth(23).Text = "1"
+            Dim Said = Modals(Sub() Press(F.tbb_IVP_Calc_Run))
+            Assert.Equal(1, Said.Count)
+            Assert.Contains("Excess work", Said(0))
+            Assert.InRange(Rows(Path.Combine(CurDir(), "Results.rsl")).Count, 1, 1000)
         End Using
     End Sub
 
