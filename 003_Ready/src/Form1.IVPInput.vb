@@ -231,42 +231,42 @@ Partial Public Class Form1
         pnl_IniDat.Controls.Add(Me.lblIniDat)
         'Create Names, Values, 3D for components 
         Try
-        For i = 1 To NComp
-            lblNameComp(i) = New System.Windows.Forms.Label
-            With lblNameComp(i)
-                .BackColor = System.Drawing.Color.Gainsboro
-                .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                ' Rows start at y = 40 and step 20 pixels, e.g. row 3 is at y = 80. The text box
-                ' at x = 149 overlaps the 100-wide label by one pixel, so the borders merge.
-                .Location = New System.Drawing.Point(50, 40 + (i - 1) * 20)
-                .Size = New System.Drawing.Size(100, 21)
-                .Font = txtFont1
-                .Text = "xo(" & i & ") = "
-                .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-                pnl_IniDat.Controls.Add(lblNameComp(i))
-            End With
-            tbxValComp(i) = New System.Windows.Forms.TextBox
-            With tbxValComp(i)
-                .BackColor = System.Drawing.Color.White
-                .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                .Location = New System.Drawing.Point(149, 40 + (i - 1) * 20)
-                .Size = New System.Drawing.Size(120, 20)
-                .Font = txtFont
-                If Flag = "Read" Then
-                    ' The file needs at least NComp lines, one number each, parsed with the
-                    ' current culture. Each value is redisplayed in scientific form, e.g. 0.5
-                    ' becomes "5.000000E-01".
-                    .Text = Format(CType(SR.ReadLine(), Double), "0.000000E+00")
-                Else
-                    .Text = "0.000000E+00"
-                End If
-                .TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-                pnl_IniDat.Controls.Add(tbxValComp(i))
-                ' The handlers go on freshly created boxes, so reloading never doubles them.
-                AddHandler .KeyPress, AddressOf TheHandler0
-                AddHandler .Leave, AddressOf TheHandler
-            End With
-        Next
+            For i = 1 To NComp
+                lblNameComp(i) = New System.Windows.Forms.Label
+                With lblNameComp(i)
+                    .BackColor = System.Drawing.Color.Gainsboro
+                    .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                    ' Rows start at y = 40 and step 20 pixels, e.g. row 3 is at y = 80. The text box
+                    ' at x = 149 overlaps the 100-wide label by one pixel, so the borders merge.
+                    .Location = New System.Drawing.Point(50, 40 + (i - 1) * 20)
+                    .Size = New System.Drawing.Size(100, 21)
+                    .Font = txtFont1
+                    .Text = "xo(" & i & ") = "
+                    .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+                    pnl_IniDat.Controls.Add(lblNameComp(i))
+                End With
+                tbxValComp(i) = New System.Windows.Forms.TextBox
+                With tbxValComp(i)
+                    .BackColor = System.Drawing.Color.White
+                    .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                    .Location = New System.Drawing.Point(149, 40 + (i - 1) * 20)
+                    .Size = New System.Drawing.Size(120, 20)
+                    .Font = txtFont
+                    If Flag = "Read" Then
+                        ' The file needs at least NComp lines, one number each, parsed with the
+                        ' current culture. Each value is redisplayed in scientific form, e.g. 0.5
+                        ' becomes "5.000000E-01".
+                        .Text = Format(CType(SR.ReadLine(), Double), "0.000000E+00")
+                    Else
+                        .Text = "0.000000E+00"
+                    End If
+                    .TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+                    pnl_IniDat.Controls.Add(tbxValComp(i))
+                    ' The handlers go on freshly created boxes, so reloading never doubles them.
+                    AddHandler .KeyPress, AddressOf TheHandler0
+                    AddHandler .Leave, AddressOf TheHandler
+                End With
+            Next
         Finally
             SR.Close()
         End Try
@@ -321,51 +321,51 @@ Partial Public Class Form1
             End Try
         End If
         Try
-        ' With no parameters no rows are built and the panel shows only its heading.
-        If NParm <> 0 Then
-            For i = 1 To NParm
-                lblNamePar(i) = New System.Windows.Forms.Label
-                With lblNamePar(i)
-                    .BackColor = System.Drawing.Color.Gainsboro
-                    .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                    .Location = New System.Drawing.Point(50, 40 + (i - 1) * 20)
-                    .Size = New System.Drawing.Size(100, 21)
-                    .Font = txtFont1
-                    .Text = "p(" & i & ") = "
-                    .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-                    pnl_ModPar.Controls.Add(lblNamePar(i))
-                End With
+            ' With no parameters no rows are built and the panel shows only its heading.
+            If NParm <> 0 Then
+                For i = 1 To NParm
+                    lblNamePar(i) = New System.Windows.Forms.Label
+                    With lblNamePar(i)
+                        .BackColor = System.Drawing.Color.Gainsboro
+                        .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                        .Location = New System.Drawing.Point(50, 40 + (i - 1) * 20)
+                        .Size = New System.Drawing.Size(100, 21)
+                        .Font = txtFont1
+                        .Text = "p(" & i & ") = "
+                        .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+                        pnl_ModPar.Controls.Add(lblNamePar(i))
+                    End With
 
-                tbxValPar(i) = New System.Windows.Forms.TextBox
-                With tbxValPar(i)
-                    .BackColor = System.Drawing.Color.White
-                    .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                    .Location = New System.Drawing.Point(149, 40 + (i - 1) * 20)
-                    .Size = New System.Drawing.Size(120, 20)
-                    .Font = txtFont
-                    If Flag = "Read" Then
-                        .Text = Format(CType(SR.ReadLine(), Double), "0.000000E+00")
-                    Else
-                        .Text = "1.000000E+00"
-                    End If
-                    .TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-                    pnl_ModPar.Controls.Add(tbxValPar(i))
-                    AddHandler .KeyPress, AddressOf TheHandler0
-                    AddHandler .Leave, AddressOf TheHandler
-                End With
-                lbl1NamePar(i) = New System.Windows.Forms.Label
-                With lbl1NamePar(i)
-                    .BackColor = System.Drawing.Color.Gainsboro
-                    .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                    .Location = New System.Drawing.Point(268, 40 + (i - 1) * 20)
-                    .Size = New System.Drawing.Size(130, 21)
-                    .Font = txtFont1
-                    If Flag = "Read" Then .Text = SR1.ReadLine()
-                    .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-                    pnl_ModPar.Controls.Add(lbl1NamePar(i))
-                End With
-            Next
-        End If
+                    tbxValPar(i) = New System.Windows.Forms.TextBox
+                    With tbxValPar(i)
+                        .BackColor = System.Drawing.Color.White
+                        .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                        .Location = New System.Drawing.Point(149, 40 + (i - 1) * 20)
+                        .Size = New System.Drawing.Size(120, 20)
+                        .Font = txtFont
+                        If Flag = "Read" Then
+                            .Text = Format(CType(SR.ReadLine(), Double), "0.000000E+00")
+                        Else
+                            .Text = "1.000000E+00"
+                        End If
+                        .TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+                        pnl_ModPar.Controls.Add(tbxValPar(i))
+                        AddHandler .KeyPress, AddressOf TheHandler0
+                        AddHandler .Leave, AddressOf TheHandler
+                    End With
+                    lbl1NamePar(i) = New System.Windows.Forms.Label
+                    With lbl1NamePar(i)
+                        .BackColor = System.Drawing.Color.Gainsboro
+                        .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                        .Location = New System.Drawing.Point(268, 40 + (i - 1) * 20)
+                        .Size = New System.Drawing.Size(130, 21)
+                        .Font = txtFont1
+                        If Flag = "Read" Then .Text = SR1.ReadLine()
+                        .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+                        pnl_ModPar.Controls.Add(lbl1NamePar(i))
+                    End With
+                Next
+            End If
         Finally
             SR.Close()
             If Flag = "Read" Then SR1.Close()

@@ -267,38 +267,38 @@ Partial Public Class Form1
         SR = New System.IO.StreamReader(FS)
         Try
 
-        SR.ReadLine()
-        Num_Resch = 0
-        ' In Visual Basic a blank line compares equal to Nothing, so the count stops at the first
-        ' empty line as well as at end of file; rows after it are never loaded.
-        Do While SR.ReadLine() <> Nothing
-            Num_Resch = Num_Resch + 1
-        Loop
+            SR.ReadLine()
+            Num_Resch = 0
+            ' In Visual Basic a blank line compares equal to Nothing, so the count stops at the first
+            ' empty line as well as at end of file; rows after it are never loaded.
+            Do While SR.ReadLine() <> Nothing
+                Num_Resch = Num_Resch + 1
+            Loop
 
-        ' RESIZE THE XIJ() ARRAY SO THAT IT WILL CONTAIN ALL THE DATA
-        ReDim XIJ(Num_Resch, NComp)
+            ' RESIZE THE XIJ() ARRAY SO THAT IT WILL CONTAIN ALL THE DATA
+            ReDim XIJ(Num_Resch, NComp)
 
-        Dim rez() As String
-        Dim g As Char()
-        g = New Char() {" "c}
-        Dim Line_Str As String
-        Dim i, j As Integer
+            Dim rez() As String
+            Dim g As Char()
+            g = New Char() {" "c}
+            Dim Line_Str As String
+            Dim i, j As Integer
 
-        ' The second pass re-reads from the start and skips the header line again, so row i of XIJ
-        ' lines up with the i-th data line counted above.
-        FS.Seek(0, IO.SeekOrigin.Begin)
-        SR.DiscardBufferedData()
-        SR.ReadLine()
-        For i = 1 To Num_Resch
-            Line_Str = SR.ReadLine()
-            rez = Line_Str.Split(g)
-            For j = 0 To NComp
-                ' After splitting on single spaces, values sit at every second field starting at
-                ' index 2. Column 0 of XIJ holds the parameter from field 2, and component j comes
-                ' from field 2+2j, so component 1 is field 4.
-                XIJ(i, j) = CDbl(rez(2 + j * 2))
+            ' The second pass re-reads from the start and skips the header line again, so row i of XIJ
+            ' lines up with the i-th data line counted above.
+            FS.Seek(0, IO.SeekOrigin.Begin)
+            SR.DiscardBufferedData()
+            SR.ReadLine()
+            For i = 1 To Num_Resch
+                Line_Str = SR.ReadLine()
+                rez = Line_Str.Split(g)
+                For j = 0 To NComp
+                    ' After splitting on single spaces, values sit at every second field starting at
+                    ' index 2. Column 0 of XIJ holds the parameter from field 2, and component j comes
+                    ' from field 2+2j, so component 1 is field 4.
+                    XIJ(i, j) = CDbl(rez(2 + j * 2))
+                Next
             Next
-        Next
         Finally
             SR.Close()
             FS.Close()
