@@ -290,12 +290,12 @@ Partial Public Class Form_Koshi
             Calc_Read()
         End If
         If e.Button Is tbb_IVP_Calc_Run Then
-            DataInput(0)
-            If Math.Abs(H) >= 1.0E-33 Then Run_IVP()
+            DataInput(0, CNCL)
+            If Not CNCL Then Run_IVP()
         End If
         If e.Button Is tbb_IVP_Calc_Cont Then
-            DataInput(1)
-            If Math.Abs(H) >= 1.0E-33 Then [Continue]()
+            DataInput(1, CNCL)
+            If Not CNCL Then [Continue]()
         End If
         If e.Button Is tbb_IVP_Calc_Up Then
             ' Up lowers Te and Down raises it. Both angles are clamped to eps..Peps before the
@@ -595,7 +595,7 @@ Partial Public Class Form_Koshi
         tbb_IVP_Calc_Left.Enabled = True
     End Sub
 
-    Private Sub DataInput(ByVal Flag As Integer)
+    Private Sub DataInput(ByVal Flag As Integer, ByRef CNCLs As Boolean)
 
         For I = 1 To NComp
             ' Flag 0 starts from the typed initial values. Flag 1 continues from the last state in
@@ -665,8 +665,9 @@ Partial Public Class Form_Koshi
         Next Axis
         H = CDbl(tbxMeth0Val(11).Text)
         ' Returning here leaves LTmax, the result arrays and I_Param/F_Param holding the values
-        ' from the previous call.
-        If Math.Abs(H) < 1.0E-33 Then
+        ' from the previous call, so CNCLs tells the caller not to run.
+        CNCLs = Math.Abs(H) < 1.0E-33
+        If CNCLs Then
             MsgBox("H it is not enough")
             Exit Sub
         End If
